@@ -319,7 +319,7 @@ Public Class Form1
                 ' first five characters are not a number fails the conversion. The cut depends
                 ' only on this angle; CheckBox2 just shows or hides the box.
                 ThisBevel = Mid(ComboBox1.Text, 1, 5)
-
+                TanLen = 0
                 If ThisBevel > 0.01 Then  'add top bevel to the difference
                     ThisBevel = 90 - ThisBevel
                     LocalThickness = SubstrateThickness + MaxShingleThickness
@@ -363,8 +363,7 @@ Public Class Form1
 
                     PrintLine(1, "    //end of the bevel")
                 End If
-                ' TanLen is a form field that is set only when a bevel is cut. Without a bevel,
-                ' this wedge uses the value from the last beveled run, or 0 before any.
+                ' TanLen is reset before the bevel test, so without a bevel this wedge is flat.
                 PrintLine(1, "rotate([0, 90, 0])")
                 PrintLine(1, "translate([" & 0 - SubstrateThickness & ", " & RowYOffset + 0.2 & ", " & 0 & "])")  ' used a kludge to get rid of the porchupine thing
                 PrintLine(1, "   color(""green"")")
@@ -426,7 +425,7 @@ Public Class Form1
 
     ''' <summary>
     ''' Assigning these raises the TextChanged and CheckedChanged handlers, so the height note is
-    ''' refreshed and unchecking CheckBox2 hides the pitch box.
+    ''' refreshed and checking CheckBox2 shows the pitch box, as at start-up.
     ''' </summary>
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         'this button resets the parameter values to the defaults
@@ -445,7 +444,7 @@ Public Class Form1
         TextBox16.Text = "0.50"
         TextBox17.Text = "2.00"
         CheckBox1.Checked = False
-        CheckBox2.Checked = False
+        CheckBox2.Checked = True
         CheckBox3.Checked = False
         ComboBox1.Text = "30.00"
 
@@ -458,7 +457,7 @@ Public Class Form1
     Private Sub TextBox5_Changed(sender As Object, e As EventArgs) Handles TextBox5.TextChanged
         If (TextBox2.Text <> "" And TextBox5.Text <> "" And TextBox7.Text <> "") Then
             If IsNumeric(TextBox5.Text) And IsNumeric(TextBox2.Text) And IsNumeric(TextBox7.Text) Then
-                Notes.Text = "Maximum Shingle Length will be " & ((CDec(TextBox2.Text) - 1) * CDec(TextBox7.Text) + CDec(TextBox5.Text))
+                Notes.Text = "Shingle Plate Height will be " & ((CDec(TextBox2.Text) - 1) * CDec(TextBox7.Text) + CDec(TextBox5.Text))
             Else
                 MsgBox("ERROR: Maximum Shingle Length value is not numeric", vbOKOnly)
                 TextBox5.Focus()
@@ -551,8 +550,8 @@ Public Class Form1
 
             If ctl.Name <> "Notes" Then
                 parmamount = ctl.Text
-                ' An empty box is stored as the word NULL, and loading puts that word back as the
-                ' box's text.
+                ' An empty box is stored as the word NULL, and loading turns that word back into
+                ' an empty box.
                 If Len(parmamount) = 0 Then
                     parmamount = "NULL"
                 End If
@@ -632,7 +631,7 @@ Public Class Form1
                         If ControlName = DataLabel Then
                             ' Assigning Text raises TextChanged, so loading TextBox2, 5 or 7
                             ' recomputes the height note or shows their error box.
-                            ctl.Text = DataValue
+                            ctl.Text = If(DataValue = "NULL", "", DataValue)
                         End If
                     Next
                 End If
