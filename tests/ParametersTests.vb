@@ -32,7 +32,8 @@ Public Class ParametersTests
 
     <Test>
     Public Sub RestoreGivesStartUpValues()
-        Dim startUp = Form.Controls.Cast(Of Control).Select(Function(c) c.Name & "=" & c.Text & If(TypeOf c Is CheckBox, CStr(CType(c, CheckBox).Checked), "")).Where(Function(s) Not s.StartsWith("Notes=")).ToList()
+        Dim values = Function() Form.Controls.Cast(Of Control).Select(Function(c) c.Name & "=" & c.Text & If(TypeOf c Is CheckBox, CStr(CType(c, CheckBox).Checked), "")).Where(Function(s) Not s.StartsWith("Notes=")).ToList()
+        Dim startUp = values()
         For Each name In {"TextBox1", "TextBox2", "TextBox5", "TextBox7", "TextBox12", "TextBox17"}
             Box(name).Text = "3"
         Next
@@ -41,7 +42,7 @@ Public Class ParametersTests
         Check("CheckBox2").Checked = False
         Check("CheckBox3").Checked = True
         Click("Button5")
-        Dim restored = Form.Controls.Cast(Of Control).Select(Function(c) c.Name & "=" & c.Text & If(TypeOf c Is CheckBox, CStr(CType(c, CheckBox).Checked), "")).Where(Function(s) Not s.StartsWith("Notes=")).ToList()
+        Dim restored = values()
         CollectionAssert.AreEqual(startUp, restored)
         Assert.IsTrue(Box("ComboBox1").Visible)
         Assert.AreEqual("Shingle Plate Height will be 76.90", Box("Notes").Text)
