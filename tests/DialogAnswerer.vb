@@ -5,7 +5,7 @@
 ''' </summary>
 Public Class DialogAnswerer
     Implements IDisposable
-    Public FileName As String
+    Private ReadOnly FileName As String
     Public MessageBoxes As Integer
     Private ReadOnly Ticker As New Timer With {.Interval = 100}
 
@@ -40,9 +40,13 @@ Public MustInherit Class FormTest
     Protected Folder As String
 
     <SetUp>
-    Public Sub ShowForm()
+    Public Sub MakeFolderAndShowForm()
         Folder = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         IO.Directory.CreateDirectory(Folder)
+        ShowForm()
+    End Sub
+
+    Protected Sub ShowForm()
         Form = New RoofingShakeShingles.Form1()
         Form.Show()
     End Sub
