@@ -195,6 +195,11 @@ Public Class Form1
             ErrorFlag = True
             TextBox17.Focus()
         End If
+        If IsNumeric(Mid(ComboBox1.Text, 1, 5)) = False Then
+            MsgBox("ERROR: Roof Pitch is not numeric.", vbOKOnly)
+            ErrorFlag = True
+            ComboBox1.Focus()
+        End If
         If CheckBox3.Checked = True Then
             EnableTabRegularity = True
         Else
@@ -241,13 +246,15 @@ Public Class Form1
                 ' The substrate runs in Y from half the longest shingle to the last row. With the
                 ' defaults that is 3.45 + 14 * 5.00 + 3.45 = 76.90.
                 SubstrateOffset = MaxShingleLength / 2.0
+                ' OpenSCAD reads only a period as the decimal point, so the script's numbers are
+                ' written with the invariant culture; the user's culture comes back after FileClose.
+                Dim UserCulture = Threading.Thread.CurrentThread.CurrentCulture
+                Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
                 PrintLine(1, "rotate([0,0,-90])")
                 PrintLine(1, "difference()")
                 PrintLine(1, "{")
                 PrintLine(1, "union()")
                 PrintLine(1, "{")
-                ' Decimals are joined into the script using the current culture's formatting, and
-                ' OpenSCAD reads only a period as the decimal point.
                 PrintLine(1, "translate([0, " & SubstrateOffset & ", 0])")
                 PrintLine(1, "{cube([" & SubstrateWidth & ", " & VerticalOffset * (RowsNeeded - 1) + MaxShingleLength / 2.0 & ", " & SubstrateThickness & "]);}")
 
@@ -316,8 +323,8 @@ Public Class Form1
                 PrintLine(1, "}    //end of union")
                 ' Only the first five characters are read as the angle. The list entries'
                 ' two-digit degrees, such as 09.46, keep the degree sign out of them. Text whose
-                ' first five characters are not a number fails the conversion. The cut depends
-                ' only on this angle; CheckBox2 just shows or hides the box.
+                ' first five characters are not a number was refused before the file was opened.
+                ' The cut depends only on this angle; CheckBox2 just shows or hides the box.
                 ThisBevel = Mid(ComboBox1.Text, 1, 5)
                 TanLen = 0
                 If ThisBevel > 0.01 Then  'add top bevel to the difference
@@ -344,8 +351,8 @@ Public Class Form1
 
                     ThisCosine = Math.Cos(ThisBevel / 360.0 * 2 * pi) * SubstrateThickness
                     ThisSine = Math.Cos(ThisBevel / 360.0 * 2 * pi) * SubstrateThickness
-                    LocalCos = Math.Cos((90 - ThisBevel / 360.0) * 2 * pi) * LocalThickness
-                    LocalSin = Math.Sin((90 - ThisBevel / 360.0) * 2 * pi) * LocalThickness
+                    LocalCos = Math.Cos((90 - ThisBevel) / 360.0 * 2 * pi) * LocalThickness
+                    LocalSin = Math.Sin((90 - ThisBevel) / 360.0 * 2 * pi) * LocalThickness
 
                     ' The wedge is placed at the last row's Y, the top edge of the panel, and
                     ' extruded across the full row width.
@@ -373,6 +380,7 @@ Public Class Form1
                 PrintLine(1, "   polygon(points =[ [0, 0], [" & SubstrateThickness + 0.01 & ", 0], [" & SubstrateThickness + 0.01 & ", " & 0 - TanLen & "], [0, 0] ]);")
                 PrintLine(1, "}    //end of the difference")
                 FileClose(1)
+                Threading.Thread.CurrentThread.CurrentCulture = UserCulture
                 ' ShingleCount covers all rows, including trimmed and halved shingles.
                 Notes.Text = Notes.Text & crlf & "Shingle Count = " & ShingleCount
                 Notes.Text = Notes.Text & crlf & "Process completed"

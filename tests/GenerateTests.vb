@@ -14,7 +14,7 @@ Public Class GenerateTests
         Assert.AreEqual(15, script.Count(Function(l) l.StartsWith("//Row Number ")))
         Dim cubes = script.Count(Function(l) l.StartsWith("   {cube(["))
         Assert.AreEqual("Shingle Count = " & cubes & vbCrLf & "Process completed", Box("Notes").Text.Trim())
-        Assert.That(script, Has.Some.StartsWith("polygon(points=["), "the 30 degree pitch cuts a top bevel")
+        CollectionAssert.Contains(script, "polygon(points=[ [0,0], [2.944,0], [2.944,1.7], [0,0] ]);", "the 30 degree pitch cuts a top bevel at that angle")
     End Sub
 
     <Test>
@@ -44,6 +44,21 @@ Public Class GenerateTests
         Dim script = Generate("flat.scad")
         Assert.That(script, Has.None.StartsWith("//top bevel"))
         Assert.AreEqual("   polygon(points =[ [0, 0], [2.01, 0], [2.01, 0], [0, 0] ]);", script.Last(Function(l) l.StartsWith("   polygon(")))
+    End Sub
+
+    <Test>
+    Public Sub CommaDecimalCultureStillWritesPeriodsInScript()
+        Dim userCulture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            For Each textBox In Form.Controls.OfType(Of TextBox)()
+                textBox.Text = textBox.Text.Replace(".", ",")
+            Next
+            Dim script = Generate()
+            CollectionAssert.IsSubsetOf({"translate([0, 3.45, 0])", "{cube([100, 73.45, 2.00]);}", "polygon(points=[ [0,0], [2.944,0], [2.944,1.7], [0,0] ]);"}, script)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = userCulture
+        End Try
     End Sub
 
     <Test>
