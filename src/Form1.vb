@@ -483,10 +483,9 @@ Public Class Form1
 
 
     ''' <summary>
-    ''' Despite its name, this runs on Load, once per form instance, so the pitch list is filled
-    ''' once.
+    ''' This runs on Load, once per form instance, so the pitch list is filled once.
     ''' </summary>
-    Private Sub Form1_Enter(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
         Label11.Text = version
         If IsNumeric(TextBox5.Text) And IsNumeric(TextBox2.Text) And IsNumeric(TextBox7.Text) Then
             Notes.Text = "Shingle Plate Height will be " & ((CDec(TextBox2.Text) - 1) * CDec(TextBox7.Text) + CDec(TextBox5.Text))
